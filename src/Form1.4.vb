@@ -437,6 +437,9 @@ Partial Public Class Form1
     Private Sub ListBoxOtomoLoad_SelectedIndexChanged(ByVal sender As System.Object, _
                                          ByVal e As System.EventArgs) Handles ListBoxOtomoLoad.SelectedIndexChanged
 
+        ' Clearing the list after a delete leaves nothing selected, and no line to load.
+        If ListBoxOtomoLoad.SelectedIndex = -1 Then Exit Sub
+
         ButtonOtomoDelete.Enabled = True
 
         Dim i As Integer

@@ -4,10 +4,10 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Rebuilds both tables on every call and reads the current amount and pair each time, so
-    ''' either control triggers a full refresh. SelectedIndex must be 0 to 26; at -1, with nothing
-    ''' selected, the array lookups throw.
+    ''' either control triggers a full refresh. Until a pair is selected it does nothing.
     ''' </summary>
-    Private Sub ComboBoxKitchenPair_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxKitchenIngredientPair.SelectedIndexChanged, NumericUpDownKitchenAmount.Click
+    Private Sub ComboBoxKitchenPair_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxKitchenIngredientPair.SelectedIndexChanged, NumericUpDownKitchenAmount.ValueChanged
+        If ComboBoxKitchenIngredientPair.SelectedIndex = -1 Then Exit Sub
         '配列宣言
         Dim dieteffect(4, 26) As String
         ' One rating per pair, in the same column order as the effect table. It does not depend on

@@ -361,6 +361,16 @@ Partial Public Class Form1
             Dim AdmissionLimit As Integer
 
             For LoopKitchen1 = 0 To 4
+                ' Each row starts from nothing, so an empty cell or an unmatched level and rank
+                ' takes no class, id, chance or limit from the row above, and a row that matches
+                ' no key keeps no type, shares or chances from before.
+                ReDim PracticableTibetKitchenOver1(2), PracticableTibetKitchenSeat1(2)
+                Probability = 0
+                AdmissionLimit = 0
+                Array.Clear(KitchenMovementProbability, LoopKitchen1 * 3, 3)
+                For LoopKitchen2 = 6 To 9
+                    DataGridViewKitchenMovementProbability.Item(LoopKitchen2, LoopKitchen1).Value = Nothing
+                Next LoopKitchen2
                 For LoopKitchen2 = 0 To 69
                     If DataGridViewKitchenMovementProbability.Item(1, LoopKitchen1).Value = KitchenMovementProbabilityFacilityLevel(LoopKitchen2, 0) AndAlso DataGridViewKitchenMovementProbability.Item(2, LoopKitchen1).Value = KitchenMovementProbabilityFacilityLevel(LoopKitchen2, 1) Then
                         Probability = CDec(KitchenMovementProbabilityFacilityLevel(LoopKitchen2, 2))
@@ -397,25 +407,25 @@ Partial Public Class Form1
                     ' 3321. Ten-digit keys are whole numbers well inside Double's exact range.
                     If CDbl(PracticableTibetKitchen(LoopKitchen2, 0)) = CDbl(AdmissionLimit & PracticableTibetKitchenOver1(2) & PracticableTibetKitchenOver1(1) & PracticableTibetKitchenOver1(0)) Then
                         DataGridViewKitchenMovementProbability.Item(6, LoopKitchen1).Value = PracticableTibetKitchenOver1(2) & PracticableTibetKitchenOver1(1) & PracticableTibetKitchenOver1(0) & "型"
-                        KitchenMovementProbability(LoopKitchen1, 0) = 0
-                        KitchenMovementProbability(LoopKitchen1, 1) = 0
-                        KitchenMovementProbability(LoopKitchen1, 2) = 0
+                        KitchenMovementProbability(LoopKitchen1, 0) = -1
+                        KitchenMovementProbability(LoopKitchen1, 1) = -1
+                        KitchenMovementProbability(LoopKitchen1, 2) = -1
                         ' Step k takes share column k+1 for the k-th highest class and gives it to
-                        ' the first slot that has that class and is still 0. With equal classes,
-                        ' the "= 0" check sends each step to a different slot, left to right. For
+                        ' the first slot that has that class and is still -1. With equal classes,
+                        ' the "= -1" check sends each step to a different slot, left to right. For
                         ' example, slot classes 2, 2, 1 sort to 1, 2, 2. Step 0 fills slot 0, step
                         ' 1 skips slot 0 (now set) and fills slot 1, and step 2 fills slot 2.
                         For LoopStep = 0 To 2
-                            If PracticableTibetKitchenOver2(0) = PracticableTibetKitchenOver1(2 - LoopStep) AndAlso KitchenMovementProbability(LoopKitchen1, 0) = 0 Then
+                            If PracticableTibetKitchenOver2(0) = PracticableTibetKitchenOver1(2 - LoopStep) AndAlso KitchenMovementProbability(LoopKitchen1, 0) = -1 Then
                                 ' The stored chance is base chance × share, but the column shows
                                 ' the share alone. For example, base 0.5 with share 0.35 stores
                                 ' 0.175 and shows "35%". Fix truncates, so 0.355 would show 35.
                                 KitchenMovementProbability(LoopKitchen1, 0) = Probability * PracticableTibetKitchen(LoopKitchen2, LoopStep + 1)
                                 DataGridViewKitchenMovementProbability.Item(7, LoopKitchen1).Value = Fix(PracticableTibetKitchen(LoopKitchen2, LoopStep + 1) * 100) & "%"
-                            ElseIf PracticableTibetKitchenOver2(1) = PracticableTibetKitchenOver1(2 - LoopStep) AndAlso KitchenMovementProbability(LoopKitchen1, 1) = 0 Then
+                            ElseIf PracticableTibetKitchenOver2(1) = PracticableTibetKitchenOver1(2 - LoopStep) AndAlso KitchenMovementProbability(LoopKitchen1, 1) = -1 Then
                                 KitchenMovementProbability(LoopKitchen1, 1) = Probability * PracticableTibetKitchen(LoopKitchen2, LoopStep + 1)
                                 DataGridViewKitchenMovementProbability.Item(8, LoopKitchen1).Value = Fix(PracticableTibetKitchen(LoopKitchen2, LoopStep + 1) * 100) & "%"
-                            ElseIf PracticableTibetKitchenOver2(2) = PracticableTibetKitchenOver1(2 - LoopStep) AndAlso KitchenMovementProbability(LoopKitchen1, 2) = 0 Then
+                            ElseIf PracticableTibetKitchenOver2(2) = PracticableTibetKitchenOver1(2 - LoopStep) AndAlso KitchenMovementProbability(LoopKitchen1, 2) = -1 Then
                                 KitchenMovementProbability(LoopKitchen1, 2) = Probability * PracticableTibetKitchen(LoopKitchen2, LoopStep + 1)
                                 DataGridViewKitchenMovementProbability.Item(9, LoopKitchen1).Value = Fix(PracticableTibetKitchen(LoopKitchen2, LoopStep + 1) * 100) & "%"
                             End If
@@ -423,7 +433,7 @@ Partial Public Class Form1
                     End If
                 Next LoopKitchen2
                 ' This runs after the class match, so a fixed-combination hit replaces the type
-                ' label and all three chances from that match. It needs no "= 0" check because ids
+                ' label and all three chances from that match. It needs no "= -1" check because ids
                 ' from different table rows are all distinct.
                 For LoopKitchen2 = 0 To 206
                     If CDbl(PracticableTibetKitchen(LoopKitchen2, 0)) = CDbl(AdmissionLimit & PracticableTibetKitchenSeat1(2) & PracticableTibetKitchenSeat1(1) & PracticableTibetKitchenSeat1(0)) Then

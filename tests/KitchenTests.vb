@@ -22,7 +22,7 @@ Public Class KitchenTests
     End Sub
 
     <Fact>
-    Public Sub MealEffectReadsTheCountWhenThePairChanges()
+    Public Sub MealEffectFollowsTheCountAndThePair()
         Using app As New FormDriver()
             Dim count = app.Find(Of NumericUpDown)("NumericUpDownKitchenAmount")
             Dim pair = app.Find(Of ComboBox)("ComboBoxKitchenIngredientPair")
@@ -30,6 +30,8 @@ Public Class KitchenTests
             Assert.Equal({"体力+30", "★★★", "36%"}, meal())
 
             count.Value = 3
+            Assert.Equal({"体力+20", "★★★", "36%"}, meal())
+
             pair.SelectedItem = "肉×果実"
             Assert.Equal({"攻撃力UP【大】", "★★★", "36%"}, meal())
 
@@ -87,6 +89,17 @@ Public Class KitchenTests
 
             Assert.Equal("533型 25% 35% 40%", shares(4))
             Assert.Contains("15％｜ネコの解体術【大】", app.Items("CheckedListBoxKitchenMovementProbability"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BlankRowsShowNoTypeAndAddNoChance()
+        Dim rowZeroOnly = {FormDriver.KitchenRows(0), ",,,,,", ",,,,,", ",,,,,", ",,,,,"}
+        Using app As New FormDriver(SlotOne(), FormDriver.Csv("KitchenData2.csv", rowZeroOnly))
+            app.Click("ButtonKitchenLoad2")
+
+            Assert.Equal("", app.GridRow(app.Grid, 1).Trim())
+            Assert.Contains("0％｜", app.Items("CheckedListBoxKitchenMovementProbability"))
         End Using
     End Sub
 
