@@ -83,13 +83,13 @@ Partial Public Class Form1
     Private Sub ButtonOtomoCalculation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOtomoCalculation.Click
 
         '職人タイプボーナス
-        Dim IppanBonus As Integer
-        Dim EsBonus As Integer
+        Dim AttackBonus As Integer
+        Dim DefenceBonus As Integer
         '職人タイプボーナス
 
         'きりたた
         Dim OtomoKireaji As Decimal
-        Dim KireajiHp As Decimal
+        Dim KireajiElemental As Decimal
         'きりたた
 
         'ステータス用
@@ -131,7 +131,7 @@ Partial Public Class Form1
 
         '被ダメージ計算
 
-        Dim KireajiSkiltArray() As Decimal
+        Dim OtomoSkillValue() As Decimal
 
         '計算用辞書
 
@@ -142,15 +142,14 @@ Partial Public Class Form1
         Dim DictionariesHitpoint() As Integer = {100, 100, 100, 101, 102, 103, 104, 105, 106, 107, 109, 111, 113, 115, 117, 119, 121, 124, 127, 130}
         ' Indexed by the affinity choice. The first entry adds 20 to both attack and defence and
         ' the second adds nothing; a third choice would overrun the array.
-        Dim DictionariesOtomoSkilFormation() As Integer = {20, 0}
+        Dim DictionariesNatsukiBonus() As Integer = {20, 0}
 
         '各値
-        Dim TimeCoefficient() As Decimal = {0.5, 0.5, 0.05, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.7, 0.85, 0.05, 0.2}
-        ' Picked by the sharpness colour, not by the character choice. It multiplies physical
-        ' damage.
-        Dim OtomoCharacterCoefficient() As Decimal = {1.25, 1.125, 1}
+        Dim EscapeCoefficient() As Decimal = {0.5, 0.5, 0.05, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.7, 0.85, 0.05, 0.2}
+        ' Picked by the sharpness colour. It multiplies physical damage.
+        Dim KireajiPhysicalCoefficient() As Decimal = {1.25, 1.125, 1}
         ' Also picked by the sharpness colour. It multiplies elemental damage.
-        Dim AttackRateDefence() As Decimal = {1.0625, 1, 0.75}
+        Dim KireajiElementalCoefficient() As Decimal = {1.0625, 1, 0.75}
         ' This table and the next two are indexed by the quest level choice, so that list may
         ' offer at most eight entries.
         Dim DefenceRate() As Decimal = {1.3, 2.4, 1.3, 1.9, 2.9, 3.7, 3.7, 3.7}
@@ -193,7 +192,7 @@ Partial Public Class Form1
         OtomoSkilArray(1, 13) = 0.2
 
         'きりたた
-        ReDim KireajiSkiltArray(CheckedListBoxOtomoSkills.Items.Count - 1)
+        ReDim OtomoSkillValue(CheckedListBoxOtomoSkills.Items.Count - 1)
 
         'きりたた
 
@@ -205,11 +204,11 @@ Partial Public Class Form1
             ' the table, and fewer would break the reads up to index 13.
             If CheckedListBoxOtomoSkills.GetItemChecked(A) = True Then
 
-                KireajiSkiltArray(A) = OtomoSkilArray(1, A)
+                OtomoSkillValue(A) = OtomoSkilArray(1, A)
 
             Else
 
-                KireajiSkiltArray(A) = OtomoSkilArray(0, A)
+                OtomoSkillValue(A) = OtomoSkilArray(0, A)
 
             End If
 
@@ -217,49 +216,49 @@ Partial Public Class Form1
 
         '序盤のやつ
 
-        OtomoAttackSkilNumber = CInt(DictionariesAttackFormation(NumericUpDownOtomoLV.Value - 1) + DictionariesOtomoSkilFormation(ComboBoxOtomoNatsuki.SelectedIndex)) + KireajiSkiltArray(3) + KireajiSkiltArray(5) + KireajiSkiltArray(6) + KireajiSkiltArray(11)
+        OtomoAttackSkilNumber = DictionariesAttackFormation(NumericUpDownOtomoLV.Value - 1) + DictionariesNatsukiBonus(ComboBoxOtomoNatsuki.SelectedIndex) + OtomoSkillValue(3) + OtomoSkillValue(5) + OtomoSkillValue(6) + OtomoSkillValue(11)
         ' Defence adds skills 4, 6 and 12, so skill 6 raises both stats.
-        OtomoDefenceSkilNumber = CInt(DictionariesDefenceFormation(NumericUpDownOtomoLV.Value - 1) + DictionariesOtomoSkilFormation(ComboBoxOtomoNatsuki.SelectedIndex)) + KireajiSkiltArray(4) + KireajiSkiltArray(6) + KireajiSkiltArray(12)
+        OtomoDefenceSkilNumber = DictionariesDefenceFormation(NumericUpDownOtomoLV.Value - 1) + DictionariesNatsukiBonus(ComboBoxOtomoNatsuki.SelectedIndex) + OtomoSkillValue(4) + OtomoSkillValue(6) + OtomoSkillValue(12)
 
         '職人タイプボーナスやつ
 
         If ComboBoxOtomoType.SelectedIndex = 0 Then
             '汎用型こうげき
-            IppanBonus = 200
-            EsBonus = 0
+            AttackBonus = 200
+            DefenceBonus = 0
         ElseIf ComboBoxOtomoType.SelectedIndex = 1 Then
             '汎用型こうげき
-            IppanBonus = 0
-            EsBonus = 200
+            AttackBonus = 0
+            DefenceBonus = 200
         ElseIf ComboBoxOtomoType.SelectedIndex = 2 AndAlso OtomoAttackSkilNumber + 200 < 301 Then
             'イースキル型えんちょり
-            IppanBonus = 200
-            EsBonus = 0
+            AttackBonus = 200
+            DefenceBonus = 0
         ElseIf ComboBoxOtomoType.SelectedIndex = 2 AndAlso OtomoAttackSkilNumber + 200 >= 301 Then
             'イースキル型えんちょり
-            IppanBonus = 301 - OtomoAttackSkilNumber
+            AttackBonus = 301 - OtomoAttackSkilNumber
             ' Type 2 gives attack just enough to reach 301, the blue tier, and gives defence the
             ' rest of the 200. Example: base attack 150 gives 151 to attack and 49 to defence. If
             ' the base is already above 301, the attack share turns negative and defence gets more
             ' than 200.
-            EsBonus = 200 - IppanBonus
+            DefenceBonus = 200 - AttackBonus
         ElseIf ComboBoxOtomoType.SelectedIndex = 3 AndAlso OtomoAttackSkilNumber <= 151 Then
             'イースキル型しまった
-            IppanBonus = 151 - OtomoAttackSkilNumber
+            AttackBonus = 151 - OtomoAttackSkilNumber
             ' Type 3 lifts attack to 151, the green tier, and gives defence the rest. Example:
             ' base attack 120 gives 31 to attack and 169 to defence.
-            EsBonus = 200 - IppanBonus
+            DefenceBonus = 200 - AttackBonus
         ElseIf ComboBoxOtomoType.SelectedIndex = 3 AndAlso OtomoAttackSkilNumber > 151 Then
             'イースキル型しまった
-            IppanBonus = 0
-            EsBonus = 200
+            AttackBonus = 0
+            DefenceBonus = 200
         End If
 
 
         ' Each handled type splits 200 points between attack and defence. Any other type index
         ' leaves both bonuses at 0.
-        intOtomoAttack = OtomoAttackSkilNumber + IppanBonus
-        intOtomoDefence = OtomoDefenceSkilNumber + EsBonus
+        intOtomoAttack = OtomoAttackSkilNumber + AttackBonus
+        intOtomoDefence = OtomoDefenceSkilNumber + DefenceBonus
 
         TextBoxOtomoAttackValue.Text = intOtomoAttack
         TextBoxOtomoDefenceValue.Text = intOtomoDefence
@@ -274,39 +273,39 @@ Partial Public Class Form1
             ' Tiers are 301 and above for blue, 151 to 300 for green, and below 151 for yellow.
             ' The type 2 and type 3 bonuses aim at the same 301 and 151 limits.
             TextBoxOtomoKireaji.BackColor = Color.LightSkyBlue
-            OtomoKireaji = OtomoCharacterCoefficient(0)
-            KireajiHp = AttackRateDefence(0)
+            OtomoKireaji = KireajiPhysicalCoefficient(0)
+            KireajiElemental = KireajiElementalCoefficient(0)
         ElseIf 151 <= intOtomoAttack AndAlso intOtomoAttack < 301 Then
             'なまは
             TextBoxOtomoKireaji.Text = "緑"
             TextBoxOtomoKireaji.BackColor = Color.LightGreen
-            OtomoKireaji = OtomoCharacterCoefficient(1)
-            KireajiHp = AttackRateDefence(1)
+            OtomoKireaji = KireajiPhysicalCoefficient(1)
+            KireajiElemental = KireajiElementalCoefficient(1)
         ElseIf intOtomoAttack < 151 Then
             '弱攻撃
             TextBoxOtomoKireaji.Text = "黄"
             TextBoxOtomoKireaji.BackColor = Color.Yellow
-            OtomoKireaji = OtomoCharacterCoefficient(2)
-            KireajiHp = AttackRateDefence(2)
+            OtomoKireaji = KireajiPhysicalCoefficient(2)
+            KireajiElemental = KireajiElementalCoefficient(2)
         End If
         'きりたた
 
         'HP
 
-        OtomoHitpoint = CInt(DictionariesHitpoint(NumericUpDownOtomoLV.Value - 1) * KireajiSkiltArray(7) * KireajiSkiltArray(8))
+        OtomoHitpoint = CInt(DictionariesHitpoint(NumericUpDownOtomoLV.Value - 1) * OtomoSkillValue(7) * OtomoSkillValue(8))
         TextBoxOtomoHitpoint.Text = OtomoHitpoint
 
         ' The escape threshold is HP times the coefficient for the character index, truncated.
         ' Example: 156 × 0.5 = 78, shown as 78/156.
-        OtomoHitpointEscape = Fix(OtomoHitpoint * TimeCoefficient(ComboBoxOtomoCharacter.SelectedIndex))
+        OtomoHitpointEscape = Fix(OtomoHitpoint * EscapeCoefficient(ComboBoxOtomoCharacter.SelectedIndex))
         TextBoxOtomoHitpointEscape.Text = OtomoHitpointEscape & "/" & OtomoHitpoint
 
         ' Example: (156 − 78) / 3 = 26 seconds, or 17 seconds with skill 9 dividing by 1.5.
-        RecoveryTime = CInt(Fix((OtomoHitpoint - OtomoHitpointEscape) / 3 / KireajiSkiltArray(9)))
+        RecoveryTime = CInt(Fix((OtomoHitpoint - OtomoHitpointEscape) / 3 / OtomoSkillValue(9)))
         TextBoxOtomoRecoveryTime.Text = RecoveryTime & "秒"
 
         ' Example: 156 / 1.5 = 104 seconds.
-        RecoveryFullTime = CInt(Fix(OtomoHitpoint / 1.5 / KireajiSkiltArray(9)))
+        RecoveryFullTime = CInt(Fix(OtomoHitpoint / 1.5 / OtomoSkillValue(9)))
         TextBoxOtomoRecoveryFullTime.Text = RecoveryFullTime & "秒"
 
         'HP
@@ -327,16 +326,16 @@ Partial Public Class Form1
 
         ' The larger of the two element skills wins. With neither checked the value is 0, so
         ' elemental damage is 0.
-        If KireajiSkiltArray(0) > KireajiSkiltArray(1) Then
-            ElementalDamageNumber = CInt(KireajiSkiltArray(0))
-        ElseIf KireajiSkiltArray(0) < KireajiSkiltArray(1) Then
-            ElementalDamageNumber = CInt(KireajiSkiltArray(1))
+        If OtomoSkillValue(0) > OtomoSkillValue(1) Then
+            ElementalDamageNumber = CInt(OtomoSkillValue(0))
+        ElseIf OtomoSkillValue(0) < OtomoSkillValue(1) Then
+            ElementalDamageNumber = CInt(OtomoSkillValue(1))
         Else
             ElementalDamageNumber = 0
         End If
         '属性ダメージ
 
-        ElementalDamage = Fix((ElementalDamageNumber / 10) * KireajiHp * KireajiSkiltArray(2) * NumericUpDownOtomoElementalDamageRate.Value / 100) * DamageRate(ComboBoxOtomoQuestLV.SelectedIndex)
+        ElementalDamage = Fix((ElementalDamageNumber / 10) * KireajiElemental * OtomoSkillValue(2) * NumericUpDownOtomoElementalDamageRate.Value / 100) * DamageRate(ComboBoxOtomoQuestLV.SelectedIndex)
         ' Example: 330 / 10 × 1.0625 (blue) × 1 × rate 100 gives Fix(35.06) = 35 at quest
         ' multiplier 1.
         intElementalDamage = Fix(ElementalDamage)
@@ -350,8 +349,8 @@ Partial Public Class Form1
         TextBoxOtomoElementalDamage.Text = intElementalDamage
 
         '爆弾
-        SmallBombDamage = Fix(12 * KireajiSkiltArray(10) * DamageRate(ComboBoxOtomoQuestLV.SelectedIndex))
-        BigBombDamage = Fix(40 * KireajiSkiltArray(10) * DamageRate(ComboBoxOtomoQuestLV.SelectedIndex))
+        SmallBombDamage = Fix(12 * OtomoSkillValue(10) * DamageRate(ComboBoxOtomoQuestLV.SelectedIndex))
+        BigBombDamage = Fix(40 * OtomoSkillValue(10) * DamageRate(ComboBoxOtomoQuestLV.SelectedIndex))
         TextBoxOtomoSmallBombDamage.Text = SmallBombDamage
         TextBoxOtomoBigBombDamage.Text = BigBombDamage
 
@@ -363,7 +362,7 @@ Partial Public Class Form1
 
         ' The rate is 10% base, plus 1% per LV, plus 20% with skill 13. Example: LV 20 with the
         ' skill gives 50%.
-        GuardRate = CDec((0.1 + (NumericUpDownOtomoLV.Value / 100) + KireajiSkiltArray(13)) * 100)
+        GuardRate = CDec((0.1 + (NumericUpDownOtomoLV.Value / 100) + OtomoSkillValue(13)) * 100)
         TextBoxOtomoGuardRate.Text = GuardRate & "％"
 
     End Sub
@@ -376,21 +375,21 @@ Partial Public Class Form1
         Dim SaveData As New ArrayList
         Dim SaveDataCheck As New ArrayList
 
-        Dim say As String
+        Dim SaveLabel As String
 
         ' Field 1 stores this label so a list entry can be rebuilt from a row as field 0 plus
         ' field 1.
-        say = " ( LV" & NumericUpDownOtomoLV.Value & " / " & ComboBoxOtomoCharacter.SelectedItem & " )"
+        SaveLabel = " ( LV" & NumericUpDownOtomoLV.Value & " / " & ComboBoxOtomoCharacter.SelectedItem & " )"
         ' The list order must match the file's line order, because loading and deleting map list
         ' index N to file line N + 1.
-        ListBoxOtomoLoad.Items.Add(ComboBoxOtomoName.SelectedItem & say)
+        ListBoxOtomoLoad.Items.Add(ComboBoxOtomoName.SelectedItem & SaveLabel)
 
         SaveData.Clear()
         ' Row layout is name, label, type index, LV, affinity index, character index, then one 0/1
         ' flag per skill. No field may contain a comma, since rows are split on commas when read
         ' back.
         SaveData.Add(ComboBoxOtomoName.SelectedItem)
-        SaveData.Add(say)
+        SaveData.Add(SaveLabel)
         SaveData.Add(ComboBoxOtomoType.SelectedIndex)
         SaveData.Add(NumericUpDownOtomoLV.Value)
         SaveData.Add(ComboBoxOtomoNatsuki.SelectedIndex)
@@ -533,7 +532,7 @@ Partial Public Class Form1
 
         StreamReaderRead.Close()
 
-        Dim StraeamWriterLoad As New StreamWriter("CsvFiles\OtomoData.csv", False, System.Text.Encoding.GetEncoding("Shift-JIS"))
+        Dim StreamWriterLoad As New StreamWriter("CsvFiles\OtomoData.csv", False, System.Text.Encoding.GetEncoding("Shift-JIS"))
 
         For i = 0 To OtomoDataArrays.Count - 1
 
@@ -541,11 +540,11 @@ Partial Public Class Form1
             ' matching.
             If i = ListBoxOtomoLoad.SelectedIndex Then
             Else
-                StraeamWriterLoad.WriteLine(OtomoDataArrays(i))
+                StreamWriterLoad.WriteLine(OtomoDataArrays(i))
             End If
         Next
 
-        StraeamWriterLoad.Close()
+        StreamWriterLoad.Close()
 
         ListBoxOtomoLoad.Items.Clear()
 
