@@ -31,7 +31,7 @@ Partial Public Class Form1
     ' This array is indexed by ComboBoxKitchenSkill.SelectedIndex, so it needs exactly one entry
     ' per combo item, in the combo's item order (49 entries, indices 0 to 48). Reordering the
     ' combo without this array pairs skills with the wrong category. The strings must match the
-    ' category names in DataTable2 exactly, because they are compared as text.
+    ' category names in CategoryTable exactly, because they are compared as text.
     Dim SubCategoryName() As String = {  "カテゴリー3",            
                                          "カテゴリー3",            
                                          "カテゴリー3",            
@@ -87,7 +87,7 @@ Partial Public Class Form1
     ' The same 34 combinations are repeated for tiers 1, 2 and 3, giving 102 rows grouped by tier.
     ' The skill names are compared as text against the combo's items, so their spelling must match
     ' the item text exactly.
-    Dim DataTable1(,) As Object = {{1,  "ネコの蹴脚術"           ,  "ネコの気球召喚術"           ,  "ネコのカリスマ"           , "35%", "30%", "35%"},         
+    Dim SkillTable(,) As Object = {{1,  "ネコの蹴脚術"           ,  "ネコの気球召喚術"           ,  "ネコのカリスマ"           , "35%", "30%", "35%"},         
                                    {1,  "ネコのはじかれ上手"       ,  "ネコの起上がり術【小】"     ,  "ネコの吹奏術"             , "20%", "20%", "60%"},         
                                    {1,  "ネコの医療術"           ,  "ネコの調合術【小】"         ,  "ネコの拳闘術"             , "20%", "25%", "55%"},         
                                    {1,  "ネコの火事場力"          ,  "ネコの道具倹約術"           ,  "ネコのツタ登りの超人"      , "25%", "35%", "40%"},         
@@ -191,10 +191,10 @@ Partial Public Class Form1
                                    {3,  "招きネコの激運"         ,  "招きネコの幸運"            ,  "ネコの吹奏術"             , "25%", "30%", "45%"}          
                                  }                               
     
-    ' Same layout as DataTable1, but the slots hold category names instead of skills. There are 35
+    ' Same layout as SkillTable, but the slots hold category names instead of skills. There are 35
     ' category triples per tier, 105 rows in all. Rows whose probabilities are all "0%" are still
     ' matched and listed, with 確率 "0%".
-    Dim DataTable2(,) As Object = {{1,  "カテゴリー1"        ,  "カテゴリー1"        ,  "カテゴリー1"       , "30%", "35%", "35%"},         
+    Dim CategoryTable(,) As Object = {{1,  "カテゴリー1"        ,  "カテゴリー1"        ,  "カテゴリー1"       , "30%", "35%", "35%"},         
                                    {1,  "カテゴリー2"        ,  "カテゴリー1"        ,  "カテゴリー1"       ,  "0%",  "0%",  "0%"},         
                                    {1,  "カテゴリー2"        ,  "カテゴリー2"        ,  "カテゴリー1"       , "20%", "20%", "60%"},         
                                    {1,  "カテゴリー2"        ,  "カテゴリー2"        ,  "カテゴリー2"       , "30%", "35%", "35%"},         
@@ -301,38 +301,38 @@ Partial Public Class Form1
                                    {3,  "カテゴリー5"        ,  "カテゴリー5"        ,  "カテゴリー5"       ,  "0%",  "0%",  "0%"}          
                                  }                               
     
-    ' The upper bound is the row count of DataTable1 minus one (34 × 3 = 102 rows, indices 0 to
+    ' The upper bound is the row count of SkillTable minus one (34 × 3 = 102 rows, indices 0 to
     ' 101). It has to change with any row added or removed, or rows are skipped or the index runs
     ' out of range.
     For i = 0 To 101 
       For j = 1 To 3 
         ' Only tier-3 rows pass this test; tier 1 and 2 rows are read but never listed. A skill
         ' that appears in several combinations adds one row for each of them.
-        If (ComboBoxKitchenSkill.SelectedItem = DataTable1(i, j)) AndAlso
-           (DataTable1(i, 0) = 3) Then
+        If (ComboBoxKitchenSkill.SelectedItem = SkillTable(i, j)) AndAlso
+           (SkillTable(i, 0) = 3) Then
           WorkRow = KitchenSkillPair.NewRow()
           ' 確率 takes the probability of the slot that matched (column j + 3), followed by the six
           ' values unchanged. Example: for {3, "ネコの蹴脚術", "ネコの気球召喚術", "ネコのカリスマ", "35%", "30%",
           ' "35%"} and the selection ネコの気球召喚術, j = 2, so the row starts with "30%".
-          WorkRow.ItemArray = New String() {DataTable1(i, j+3), DataTable1(i,1), DataTable1(i,2), DataTable1(i,3), DataTable1(i,4), DataTable1(i,5), DataTable1(i,6)}
+          WorkRow.ItemArray = New String() {SkillTable(i, j+3), SkillTable(i,1), SkillTable(i,2), SkillTable(i,3), SkillTable(i,4), SkillTable(i,5), SkillTable(i,6)}
           KitchenSkillPair.Rows.Add(WorkRow)
         End If
       Next
     Next
     
     ' 35 category triples × 3 tiers = 105 rows, indices 0 to 104. Keep this bound in step with
-    ' DataTable2.
+    ' CategoryTable.
     For i = 0 To 104 
       For j = 1 To 3 
         ' A category that fills several slots adds one row per slot. Example: for a skill in
         ' カテゴリー1, the tier-3 row {カテゴリー1, カテゴリー1, カテゴリー1, 30%, 35%, 35%} yields three rows, with
         ' 確率 30%, 35% and 35%.
-        If (SubCategoryName(ComboBoxKitchenSkill.SelectedIndex) = DataTable2(i, j)) AndAlso
-           (DataTable2(i, 0) = 3) Then
+        If (SubCategoryName(ComboBoxKitchenSkill.SelectedIndex) = CategoryTable(i, j)) AndAlso
+           (CategoryTable(i, 0) = 3) Then
           WorkRow = KitchenSkillPair.NewRow()
           ' Category rows use the same seven-column layout as skill rows, so both kinds sort and
           ' highlight together.
-          WorkRow.ItemArray = New String() {DataTable2(i, j+3), DataTable2(i,1), DataTable2(i,2), DataTable2(i,3), DataTable2(i,4), DataTable2(i,5), DataTable2(i,6)}
+          WorkRow.ItemArray = New String() {CategoryTable(i, j+3), CategoryTable(i,1), CategoryTable(i,2), CategoryTable(i,3), CategoryTable(i,4), CategoryTable(i,5), CategoryTable(i,6)}
           KitchenSkillPair.Rows.Add(WorkRow)
         End If
       Next

@@ -6,7 +6,7 @@ Partial Public Class Form1
     ''' therefore always shows only the recipes for the current choice and never keeps rows from an
     ''' earlier one.
     ''' </summary>
-    Private Sub ComboBoxKitchienDietaryEffect_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBoxKitchenDietaryEffect.SelectedIndexChanged
+    Private Sub ComboBoxKitchenDietaryEffect_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBoxKitchenDietaryEffect.SelectedIndexChanged
 
         Dim dt As New DataTable
         Dim dr As DataRow = Nothing
