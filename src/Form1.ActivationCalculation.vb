@@ -82,7 +82,7 @@ Partial Public Class Form1
 
             ' Columns are skill name, class (1 to 5) and id (101 to 149). There are 49 rows (0 to
             ' 48). Ids are distinct, so each id-based key names one set of skills.
-            Dim SpecialistListKitchen(,) As Object = { _
+            Dim SkillListKitchen(,) As Object = { _
             {"ネコの暴れ撃ち", 3, 136}, _
             {"ネコの医療術", 3, 125}, _
             {"ネコの運搬の超人", 3, 126}, _
@@ -140,7 +140,7 @@ Partial Public Class Form1
             ' and 1. The three values after a key are the shares for the highest, middle and
             ' lowest entry of that key. They add up to 1 or are all zero. The loops below assume
             ' exactly 207 rows, indexes 0 to 206.
-            Dim PracticableTibetKitchen(,) As Decimal = { _
+            Dim SelectionProbabilityKitchen(,) As Decimal = { _
             {1106103101, 0.35, 0.3, 0.35}, _
             {1124114107, 0.2, 0.2, 0.6}, _
             {1125119104, 0.2, 0.25, 0.55}, _
@@ -349,12 +349,12 @@ Partial Public Class Form1
             {3554, 0, 0, 0}, _
             {3555, 0, 0, 0}}
 
-            ' The Over arrays hold skill classes and the Seat arrays hold skill ids. Index 0 to 2
-            ' is the skill slot, which maps to grid columns 3 to 5.
-            Dim PracticableTibetKitchenOver1(2) As Integer
-            Dim PracticableTibetKitchenSeat1(2) As Integer
-            Dim PracticableTibetKitchenOver2() As Integer
-            Dim PracticableTibetKitchenSeat2() As Integer
+            ' The SkillClass arrays hold skill classes and the SkillId arrays hold skill ids.
+            ' Index 0 to 2 is the skill slot, which maps to grid columns 3 to 5.
+            Dim SkillClass1(2) As Integer
+            Dim SkillId1(2) As Integer
+            Dim SkillClass2() As Integer
+            Dim SkillId2() As Integer
             Dim LoopKitchen1 As Integer, LoopKitchen2 As Integer
             Dim LoopStep As Object
             Dim Probability As Decimal
@@ -364,7 +364,7 @@ Partial Public Class Form1
                 ' Each row starts from nothing, so an empty cell or an unmatched level and rank
                 ' takes no class, id, chance or limit from the row above, and a row that matches
                 ' no key keeps no type, shares or chances from before.
-                ReDim PracticableTibetKitchenOver1(2), PracticableTibetKitchenSeat1(2)
+                ReDim SkillClass1(2), SkillId1(2)
                 Probability = 0
                 AdmissionLimit = 0
                 Array.Clear(KitchenMovementProbability, LoopKitchen1 * 3, 3)
@@ -380,33 +380,33 @@ Partial Public Class Form1
                 ' With this ElseIf chain, a table name that matches column 3 is not tested against
                 ' columns 4 or 5 in the same step.
                 For LoopKitchen2 = 0 To 48
-                    If DataGridViewKitchenMovementProbability.Item(3, LoopKitchen1).Value = SpecialistListKitchen(LoopKitchen2, 0) Then
-                        PracticableTibetKitchenOver1(0) = CInt(SpecialistListKitchen(LoopKitchen2, 1))
-                        PracticableTibetKitchenSeat1(0) = CInt(SpecialistListKitchen(LoopKitchen2, 2))
-                    ElseIf DataGridViewKitchenMovementProbability.Item(4, LoopKitchen1).Value = SpecialistListKitchen(LoopKitchen2, 0) Then
-                        PracticableTibetKitchenOver1(1) = CInt(SpecialistListKitchen(LoopKitchen2, 1))
-                        PracticableTibetKitchenSeat1(1) = CInt(SpecialistListKitchen(LoopKitchen2, 2))
-                    ElseIf DataGridViewKitchenMovementProbability.Item(5, LoopKitchen1).Value = SpecialistListKitchen(LoopKitchen2, 0) Then
-                        PracticableTibetKitchenOver1(2) = CInt(SpecialistListKitchen(LoopKitchen2, 1))
-                        PracticableTibetKitchenSeat1(2) = CInt(SpecialistListKitchen(LoopKitchen2, 2))
+                    If DataGridViewKitchenMovementProbability.Item(3, LoopKitchen1).Value = SkillListKitchen(LoopKitchen2, 0) Then
+                        SkillClass1(0) = CInt(SkillListKitchen(LoopKitchen2, 1))
+                        SkillId1(0) = CInt(SkillListKitchen(LoopKitchen2, 2))
+                    ElseIf DataGridViewKitchenMovementProbability.Item(4, LoopKitchen1).Value = SkillListKitchen(LoopKitchen2, 0) Then
+                        SkillClass1(1) = CInt(SkillListKitchen(LoopKitchen2, 1))
+                        SkillId1(1) = CInt(SkillListKitchen(LoopKitchen2, 2))
+                    ElseIf DataGridViewKitchenMovementProbability.Item(5, LoopKitchen1).Value = SkillListKitchen(LoopKitchen2, 0) Then
+                        SkillClass1(2) = CInt(SkillListKitchen(LoopKitchen2, 1))
+                        SkillId1(2) = CInt(SkillListKitchen(LoopKitchen2, 2))
                     End If
                 Next LoopKitchen2
                 ' The copies are taken before sorting so they keep the grid's slot order (columns
                 ' 3, 4, 5). This lets each ranked share be written back to the column of the skill
                 ' it belongs to.
-                PracticableTibetKitchenOver2 = CType(PracticableTibetKitchenOver1.Clone, Integer())
-                PracticableTibetKitchenSeat2 = CType(PracticableTibetKitchenSeat1.Clone, Integer())
+                SkillClass2 = CType(SkillClass1.Clone, Integer())
+                SkillId2 = CType(SkillId1.Clone, Integer())
                 ' The sort is ascending, so keys are built from index 2, 1, 0 to read highest
                 ' first, matching the table's key order.
-                Array.Sort(PracticableTibetKitchenOver1)
-                Array.Sort(PracticableTibetKitchenSeat1)
+                Array.Sort(SkillClass1)
+                Array.Sort(SkillId1)
 
                 For LoopKitchen2 = 0 To 206
                     ' The key is built as text and compared as a number. For example, limit 3 with
                     ' slot classes 2, 3, 1 sorts to 1, 2, 3 and gives "3" & "3" & "2" & "1" =
                     ' 3321. Ten-digit keys are whole numbers well inside Double's exact range.
-                    If CDbl(PracticableTibetKitchen(LoopKitchen2, 0)) = CDbl(AdmissionLimit & PracticableTibetKitchenOver1(2) & PracticableTibetKitchenOver1(1) & PracticableTibetKitchenOver1(0)) Then
-                        DataGridViewKitchenMovementProbability.Item(6, LoopKitchen1).Value = PracticableTibetKitchenOver1(2) & PracticableTibetKitchenOver1(1) & PracticableTibetKitchenOver1(0) & "型"
+                    If CDbl(SelectionProbabilityKitchen(LoopKitchen2, 0)) = CDbl(AdmissionLimit & SkillClass1(2) & SkillClass1(1) & SkillClass1(0)) Then
+                        DataGridViewKitchenMovementProbability.Item(6, LoopKitchen1).Value = SkillClass1(2) & SkillClass1(1) & SkillClass1(0) & "型"
                         KitchenMovementProbability(LoopKitchen1, 0) = -1
                         KitchenMovementProbability(LoopKitchen1, 1) = -1
                         KitchenMovementProbability(LoopKitchen1, 2) = -1
@@ -416,18 +416,18 @@ Partial Public Class Form1
                         ' example, slot classes 2, 2, 1 sort to 1, 2, 2. Step 0 fills slot 0, step
                         ' 1 skips slot 0 (now set) and fills slot 1, and step 2 fills slot 2.
                         For LoopStep = 0 To 2
-                            If PracticableTibetKitchenOver2(0) = PracticableTibetKitchenOver1(2 - LoopStep) AndAlso KitchenMovementProbability(LoopKitchen1, 0) = -1 Then
+                            If SkillClass2(0) = SkillClass1(2 - LoopStep) AndAlso KitchenMovementProbability(LoopKitchen1, 0) = -1 Then
                                 ' The stored chance is base chance × share, but the column shows
                                 ' the share alone. For example, base 0.5 with share 0.35 stores
                                 ' 0.175 and shows "35%". Fix truncates, so 0.355 would show 35.
-                                KitchenMovementProbability(LoopKitchen1, 0) = Probability * PracticableTibetKitchen(LoopKitchen2, LoopStep + 1)
-                                DataGridViewKitchenMovementProbability.Item(7, LoopKitchen1).Value = Fix(PracticableTibetKitchen(LoopKitchen2, LoopStep + 1) * 100) & "%"
-                            ElseIf PracticableTibetKitchenOver2(1) = PracticableTibetKitchenOver1(2 - LoopStep) AndAlso KitchenMovementProbability(LoopKitchen1, 1) = -1 Then
-                                KitchenMovementProbability(LoopKitchen1, 1) = Probability * PracticableTibetKitchen(LoopKitchen2, LoopStep + 1)
-                                DataGridViewKitchenMovementProbability.Item(8, LoopKitchen1).Value = Fix(PracticableTibetKitchen(LoopKitchen2, LoopStep + 1) * 100) & "%"
-                            ElseIf PracticableTibetKitchenOver2(2) = PracticableTibetKitchenOver1(2 - LoopStep) AndAlso KitchenMovementProbability(LoopKitchen1, 2) = -1 Then
-                                KitchenMovementProbability(LoopKitchen1, 2) = Probability * PracticableTibetKitchen(LoopKitchen2, LoopStep + 1)
-                                DataGridViewKitchenMovementProbability.Item(9, LoopKitchen1).Value = Fix(PracticableTibetKitchen(LoopKitchen2, LoopStep + 1) * 100) & "%"
+                                KitchenMovementProbability(LoopKitchen1, 0) = Probability * SelectionProbabilityKitchen(LoopKitchen2, LoopStep + 1)
+                                DataGridViewKitchenMovementProbability.Item(7, LoopKitchen1).Value = Fix(SelectionProbabilityKitchen(LoopKitchen2, LoopStep + 1) * 100) & "%"
+                            ElseIf SkillClass2(1) = SkillClass1(2 - LoopStep) AndAlso KitchenMovementProbability(LoopKitchen1, 1) = -1 Then
+                                KitchenMovementProbability(LoopKitchen1, 1) = Probability * SelectionProbabilityKitchen(LoopKitchen2, LoopStep + 1)
+                                DataGridViewKitchenMovementProbability.Item(8, LoopKitchen1).Value = Fix(SelectionProbabilityKitchen(LoopKitchen2, LoopStep + 1) * 100) & "%"
+                            ElseIf SkillClass2(2) = SkillClass1(2 - LoopStep) AndAlso KitchenMovementProbability(LoopKitchen1, 2) = -1 Then
+                                KitchenMovementProbability(LoopKitchen1, 2) = Probability * SelectionProbabilityKitchen(LoopKitchen2, LoopStep + 1)
+                                DataGridViewKitchenMovementProbability.Item(9, LoopKitchen1).Value = Fix(SelectionProbabilityKitchen(LoopKitchen2, LoopStep + 1) * 100) & "%"
                             End If
                         Next LoopStep
                     End If
@@ -436,18 +436,18 @@ Partial Public Class Form1
                 ' label and all three chances from that match. It needs no "= -1" check because ids
                 ' from different table rows are all distinct.
                 For LoopKitchen2 = 0 To 206
-                    If CDbl(PracticableTibetKitchen(LoopKitchen2, 0)) = CDbl(AdmissionLimit & PracticableTibetKitchenSeat1(2) & PracticableTibetKitchenSeat1(1) & PracticableTibetKitchenSeat1(0)) Then
+                    If CDbl(SelectionProbabilityKitchen(LoopKitchen2, 0)) = CDbl(AdmissionLimit & SkillId1(2) & SkillId1(1) & SkillId1(0)) Then
                         DataGridViewKitchenMovementProbability.Item(6, LoopKitchen1).Value = "固定型"
                         For LoopStep = 0 To 2
-                            If PracticableTibetKitchenSeat2(0) = PracticableTibetKitchenSeat1(2 - LoopStep) Then
-                                KitchenMovementProbability(LoopKitchen1, 0) = Probability * PracticableTibetKitchen(LoopKitchen2, LoopStep + 1)
-                                DataGridViewKitchenMovementProbability.Item(7, LoopKitchen1).Value = Fix(PracticableTibetKitchen(LoopKitchen2, LoopStep + 1) * 100) & "%"
-                            ElseIf PracticableTibetKitchenSeat2(1) = PracticableTibetKitchenSeat1(2 - LoopStep) Then
-                                KitchenMovementProbability(LoopKitchen1, 1) = Probability * PracticableTibetKitchen(LoopKitchen2, LoopStep + 1)
-                                DataGridViewKitchenMovementProbability.Item(8, LoopKitchen1).Value = Fix(PracticableTibetKitchen(LoopKitchen2, LoopStep + 1) * 100) & "%"
-                            ElseIf PracticableTibetKitchenSeat2(2) = PracticableTibetKitchenSeat1(2 - LoopStep) Then
-                                KitchenMovementProbability(LoopKitchen1, 2) = Probability * PracticableTibetKitchen(LoopKitchen2, LoopStep + 1)
-                                DataGridViewKitchenMovementProbability.Item(9, LoopKitchen1).Value = Fix(PracticableTibetKitchen(LoopKitchen2, LoopStep + 1) * 100) & "%"
+                            If SkillId2(0) = SkillId1(2 - LoopStep) Then
+                                KitchenMovementProbability(LoopKitchen1, 0) = Probability * SelectionProbabilityKitchen(LoopKitchen2, LoopStep + 1)
+                                DataGridViewKitchenMovementProbability.Item(7, LoopKitchen1).Value = Fix(SelectionProbabilityKitchen(LoopKitchen2, LoopStep + 1) * 100) & "%"
+                            ElseIf SkillId2(1) = SkillId1(2 - LoopStep) Then
+                                KitchenMovementProbability(LoopKitchen1, 1) = Probability * SelectionProbabilityKitchen(LoopKitchen2, LoopStep + 1)
+                                DataGridViewKitchenMovementProbability.Item(8, LoopKitchen1).Value = Fix(SelectionProbabilityKitchen(LoopKitchen2, LoopStep + 1) * 100) & "%"
+                            ElseIf SkillId2(2) = SkillId1(2 - LoopStep) Then
+                                KitchenMovementProbability(LoopKitchen1, 2) = Probability * SelectionProbabilityKitchen(LoopKitchen2, LoopStep + 1)
+                                DataGridViewKitchenMovementProbability.Item(9, LoopKitchen1).Value = Fix(SelectionProbabilityKitchen(LoopKitchen2, LoopStep + 1) * 100) & "%"
                             End If
                         Next LoopStep
                     End If
@@ -458,42 +458,42 @@ Partial Public Class Form1
             ' next to each other, so dropping each repeat of its neighbour leaves every name once.
             ' The Do loop starts at index 1 and needs at least two items. There are always 15
             ' here.
-            Dim NodePoint As New ArrayList
+            Dim SkillNames As New ArrayList
             For LoopKitchen1 = 0 To 4
-                NodePoint.Add(DataGridViewKitchenMovementProbability.Item(3, LoopKitchen1).Value)
-                NodePoint.Add(DataGridViewKitchenMovementProbability.Item(4, LoopKitchen1).Value)
-                NodePoint.Add(DataGridViewKitchenMovementProbability.Item(5, LoopKitchen1).Value)
+                SkillNames.Add(DataGridViewKitchenMovementProbability.Item(3, LoopKitchen1).Value)
+                SkillNames.Add(DataGridViewKitchenMovementProbability.Item(4, LoopKitchen1).Value)
+                SkillNames.Add(DataGridViewKitchenMovementProbability.Item(5, LoopKitchen1).Value)
             Next LoopKitchen1
-            NodePoint.Sort()
+            SkillNames.Sort()
             LoopKitchen2 = 1
             Do
-                If NodePoint(LoopKitchen2) = NodePoint(LoopKitchen2 - 1) Then
-                    NodePoint.RemoveAt(LoopKitchen2)
+                If SkillNames(LoopKitchen2) = SkillNames(LoopKitchen2 - 1) Then
+                    SkillNames.RemoveAt(LoopKitchen2)
                 Else
                     LoopKitchen2 = LoopKitchen2 + 1
                 End If
-            Loop While LoopKitchen2 <= CInt(NodePoint.Count - 1)
+            Loop While LoopKitchen2 <= SkillNames.Count - 1
 
             CheckedListBoxKitchenMovementProbability.Items.Clear()
-            For LoopKitchen2 = 0 To CInt(NodePoint.Count - 1)
+            For LoopKitchen2 = 0 To SkillNames.Count - 1
                 LoopStep = 1
                 For LoopKitchen1 = 0 To 4
-                    If NodePoint(LoopKitchen2) = DataGridViewKitchenMovementProbability.Item(3, LoopKitchen1).Value Then
+                    If SkillNames(LoopKitchen2) = DataGridViewKitchenMovementProbability.Item(3, LoopKitchen1).Value Then
                         ' Because of the ElseIf chain, a companion counts once per name even if
                         ' the same name sits in two of its slots. LoopStep is reused here as the
                         ' running product of miss chances.
-                        LoopStep = LoopStep * (1 - CDec(KitchenMovementProbability(LoopKitchen1, 0)))
-                    ElseIf NodePoint(LoopKitchen2) = DataGridViewKitchenMovementProbability.Item(4, LoopKitchen1).Value Then
-                        LoopStep = LoopStep * (1 - CDec(KitchenMovementProbability(LoopKitchen1, 1)))
-                    ElseIf NodePoint(LoopKitchen2) = DataGridViewKitchenMovementProbability.Item(5, LoopKitchen1).Value Then
-                        LoopStep = LoopStep * (1 - CDec(KitchenMovementProbability(LoopKitchen1, 2)))
+                        LoopStep = LoopStep * (1 - KitchenMovementProbability(LoopKitchen1, 0))
+                    ElseIf SkillNames(LoopKitchen2) = DataGridViewKitchenMovementProbability.Item(4, LoopKitchen1).Value Then
+                        LoopStep = LoopStep * (1 - KitchenMovementProbability(LoopKitchen1, 1))
+                    ElseIf SkillNames(LoopKitchen2) = DataGridViewKitchenMovementProbability.Item(5, LoopKitchen1).Value Then
+                        LoopStep = LoopStep * (1 - KitchenMovementProbability(LoopKitchen1, 2))
                     Else
                     End If
                 Next LoopKitchen1
                 ' The combined chance is 1 minus the chance that every holder misses. For example,
                 ' two holders at 0.175 and 0.1 give 1 − 0.825 × 0.9 = 0.2575, shown as "25％｜" plus
                 ' the name.
-                CheckedListBoxKitchenMovementProbability.Items.Add(Fix((1 - LoopStep) * 100) & "％｜" & NodePoint(LoopKitchen2))
+                CheckedListBoxKitchenMovementProbability.Items.Add(Fix((1 - LoopStep) * 100) & "％｜" & SkillNames(LoopKitchen2))
             Next LoopKitchen2
             ' The list is ordered by item text, and that text begins with the percentage.
             CheckedListBoxKitchenMovementProbability.Sorted = True
