@@ -11,54 +11,51 @@ Partial Public Class Form1
     Private Sub CheckedListBoxKitchenMovementProbability_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckedListBoxKitchenMovementProbability.SelectedIndexChanged
 
         '状態移行率計算用(行列番号)
-        Dim RpajCount% = 0
+        Dim KitchenRow% = 0
 
-        '閾値幅格納用
-        Dim ArrayListKitchenMovementProbability As New ArrayList
-
-        '選択された閾値幅
-        Dim SelectedThreshold(1) As String
-        Dim TemporarySelectedThreshold(1) As String
-        Dim RpajCount2% = 0
+        '選択されたスキル
+        Dim SelectedSkill(1) As String
+        Dim SelectedSkillProbability(1) As String
+        Dim CheckedIndex% = 0
         Dim SplitChecked(1) As String
 
         '状態移行率計算用
         Dim MovementProbabilityTemp As Decimal = 1D
-        ' The result is shown only when exactly two thresholds are checked; with any other count
+        ' The result is shown only when exactly two skills are checked; with any other count
         ' the box is cleared.
         If Me.CheckedListBoxKitchenMovementProbability.CheckedItems.Count = 2 Then
             '選択されている項目を取得and対応するスタート地点・終了地点の値を配列へ
-            '閾値幅status1
+            'スキル1
             SplitChecked = Me.CheckedListBoxKitchenMovementProbability.CheckedItems(0).Split("｜")
-            ' Each list item holds a label and a threshold value separated by a full-width bar,
-            ' and only the value after the bar is matched against the grid.
-            SelectedThreshold(0) = SplitChecked(1)
+            ' Each list item holds a percentage and a skill name separated by a full-width bar,
+            ' and only the name after the bar is matched against the grid.
+            SelectedSkill(0) = SplitChecked(1)
 
-            '閾値幅status2
+            'スキル2
             SplitChecked = Me.CheckedListBoxKitchenMovementProbability.CheckedItems(1).Split("｜")
-            SelectedThreshold(1) = SplitChecked(1)
+            SelectedSkill(1) = SplitChecked(1)
 
             '状態移行率の計算And表示
-            For RpajCount = 0 To 4
-                ' Reset for each row so that a threshold matching none of this row's cells counts
+            For KitchenRow = 0 To 4
+                ' Reset for each row so that a skill matching none of this row's cells counts
                 ' as zero.
-                TemporarySelectedThreshold(0) = 0
-                TemporarySelectedThreshold(1) = 0
-                For RpajCount2 = 0 To 1
+                SelectedSkillProbability(0) = 0
+                SelectedSkillProbability(1) = 0
+                For CheckedIndex = 0 To 1
                     ' Grid columns 3, 4 and 5 map to probability columns 0, 1 and 2. The first
                     ' column that matches wins.
-                    If SelectedThreshold(RpajCount2) = Me.DataGridViewKitchenMovementProbability(3, RpajCount).Value Then
-                        TemporarySelectedThreshold(RpajCount2) = Me.KitchenMovementProbability(RpajCount, 0)
-                    ElseIf SelectedThreshold(RpajCount2) = Me.DataGridViewKitchenMovementProbability(4, RpajCount).Value Then
-                        TemporarySelectedThreshold(RpajCount2) = Me.KitchenMovementProbability(RpajCount, 1)
-                    ElseIf SelectedThreshold(RpajCount2) = Me.DataGridViewKitchenMovementProbability(5, RpajCount).Value Then
-                        TemporarySelectedThreshold(RpajCount2) = Me.KitchenMovementProbability(RpajCount, 2)
+                    If SelectedSkill(CheckedIndex) = Me.DataGridViewKitchenMovementProbability(3, KitchenRow).Value Then
+                        SelectedSkillProbability(CheckedIndex) = Me.KitchenMovementProbability(KitchenRow, 0)
+                    ElseIf SelectedSkill(CheckedIndex) = Me.DataGridViewKitchenMovementProbability(4, KitchenRow).Value Then
+                        SelectedSkillProbability(CheckedIndex) = Me.KitchenMovementProbability(KitchenRow, 1)
+                    ElseIf SelectedSkill(CheckedIndex) = Me.DataGridViewKitchenMovementProbability(5, KitchenRow).Value Then
+                        SelectedSkillProbability(CheckedIndex) = Me.KitchenMovementProbability(KitchenRow, 2)
                     End If
                 Next
                 ' The combined chance of no move is the product over rows of one minus both
                 ' selected probabilities. Example: a row with 0.1 and 0.2 gives 0.7, and rows with
                 ' no match give 1, so the result is 0.3.
-                MovementProbabilityTemp = MovementProbabilityTemp * (1 - CDbl(TemporarySelectedThreshold(0)) - CDbl(TemporarySelectedThreshold(1)))
+                MovementProbabilityTemp = MovementProbabilityTemp * (1 - CDbl(SelectedSkillProbability(0)) - CDbl(SelectedSkillProbability(1)))
             Next
             ' The percentage is truncated to one decimal place, not rounded. For example, 0.12345
             ' gives Fix(123.45) = 123, which is shown as 12.3％.
@@ -76,23 +73,23 @@ Partial Public Class Form1
         AnswerK1 = MsgBox("「No.1」へ保存しますか？", MsgBoxStyle.YesNo, "保存の確認ウィンドウ")
         If AnswerK1 = MsgBoxResult.Yes Then
 
-            Dim RapjCount1% = 0
-            Dim RapjCount2% = 0
-            Dim KVWrite As String
+            Dim KitchenRow% = 0
+            Dim KitchenColumn% = 0
+            Dim CsvLine As String
 
             ' The path is relative to the working directory, and the CsvFiles folder must already
             ' exist. False overwrites any earlier contents. The loader reads with the same
             ' Shift-JIS encoding.
             Dim writer As New System.IO.StreamWriter("CsvFiles\KitchenData1.csv", False, System.Text.Encoding.GetEncoding("Shift-JIS"))
 
-            For RapjCount1 = 0 To 4
+            For KitchenRow = 0 To 4
                 ' Each line holds five rows of six cells joined by commas without quoting, so cell
                 ' values must not contain commas.
-                KVWrite = Me.DataGridViewKitchenMovementProbability(0, RapjCount1).Value
-                For RapjCount2 = 1 To 5
-                    KVWrite &= "," & Me.DataGridViewKitchenMovementProbability(RapjCount2, RapjCount1).Value
+                CsvLine = Me.DataGridViewKitchenMovementProbability(0, KitchenRow).Value
+                For KitchenColumn = 1 To 5
+                    CsvLine &= "," & Me.DataGridViewKitchenMovementProbability(KitchenColumn, KitchenRow).Value
                 Next
-                writer.WriteLine(KVWrite)
+                writer.WriteLine(CsvLine)
             Next
             writer.Close()
         End If
@@ -103,18 +100,18 @@ Partial Public Class Form1
         AnswerK2 = MsgBox("「No.2」へ保存しますか？", MsgBoxStyle.YesNo, "保存の確認ウィンドウ")
         If AnswerK2 = MsgBoxResult.Yes Then
 
-            Dim RapjCount1% = 0
-            Dim RapjCount2% = 0
-            Dim KVWrite As String
+            Dim KitchenRow% = 0
+            Dim KitchenColumn% = 0
+            Dim CsvLine As String
 
             Dim writer As New System.IO.StreamWriter("CsvFiles\KitchenData2.csv", False, System.Text.Encoding.GetEncoding("Shift-JIS"))
 
-            For RapjCount1 = 0 To 4
-                KVWrite = Me.DataGridViewKitchenMovementProbability(0, RapjCount1).Value
-                For RapjCount2 = 1 To 5
-                    KVWrite &= "," & Me.DataGridViewKitchenMovementProbability(RapjCount2, RapjCount1).Value
+            For KitchenRow = 0 To 4
+                CsvLine = Me.DataGridViewKitchenMovementProbability(0, KitchenRow).Value
+                For KitchenColumn = 1 To 5
+                    CsvLine &= "," & Me.DataGridViewKitchenMovementProbability(KitchenColumn, KitchenRow).Value
                 Next
-                writer.WriteLine(KVWrite)
+                writer.WriteLine(CsvLine)
             Next
             writer.Close()
         End If
@@ -125,18 +122,18 @@ Partial Public Class Form1
         AnswerK3 = MsgBox("「No.3」へ保存しますか？", MsgBoxStyle.YesNo, "保存の確認ウィンドウ")
         If AnswerK3 = MsgBoxResult.Yes Then
 
-            Dim RapjCount1% = 0
-            Dim RapjCount2% = 0
-            Dim KVWrite As String
+            Dim KitchenRow% = 0
+            Dim KitchenColumn% = 0
+            Dim CsvLine As String
 
             Dim writer As New System.IO.StreamWriter("CsvFiles\KitchenData3.csv", False, System.Text.Encoding.GetEncoding("Shift-JIS"))
 
-            For RapjCount1 = 0 To 4
-                KVWrite = Me.DataGridViewKitchenMovementProbability(0, RapjCount1).Value
-                For RapjCount2 = 1 To 5
-                    KVWrite &= "," & Me.DataGridViewKitchenMovementProbability(RapjCount2, RapjCount1).Value
+            For KitchenRow = 0 To 4
+                CsvLine = Me.DataGridViewKitchenMovementProbability(0, KitchenRow).Value
+                For KitchenColumn = 1 To 5
+                    CsvLine &= "," & Me.DataGridViewKitchenMovementProbability(KitchenColumn, KitchenRow).Value
                 Next
-                writer.WriteLine(KVWrite)
+                writer.WriteLine(CsvLine)
             Next
             writer.Close()
         End If
@@ -144,35 +141,35 @@ Partial Public Class Form1
 
     '読み込み
     Private Sub ButtonKitchenLoad1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKitchenLoad1.Click
-        Dim KVRead As String
-        Dim SplitKV() As String
-        Dim CsvVWLen As Integer
-        Dim RapjCount As Integer = 0
+        Dim CsvLine As String
+        Dim SplitCsv() As String
+        Dim SplitLen As Integer
+        Dim KitchenRow As Integer = 0
 
-        Dim writer As New System.IO.StreamReader("CsvFiles\KitchenData1.csv", System.Text.Encoding.GetEncoding("Shift-JIS"))
-        For RapjCount = 0 To 4
-            KVRead = writer.ReadLine
+        Dim reader As New System.IO.StreamReader("CsvFiles\KitchenData1.csv", System.Text.Encoding.GetEncoding("Shift-JIS"))
+        For KitchenRow = 0 To 4
+            CsvLine = reader.ReadLine
             ' ReadLine returns Nothing at end of file, which also equals "" here. A short file
             ' therefore stops loading early and leaves the remaining grid rows unchanged.
-            If KVRead = "" Then
+            If CsvLine = "" Then
                 Exit For
             End If
-            SplitKV = KVRead.Split(","c)
+            SplitCsv = CsvLine.Split(","c)
 
             ' Each line must have at least six comma-separated fields, or indexing past the end
             ' throws.
-            Me.DataGridViewKitchenMovementProbability(0, RapjCount).Value = SplitKV(0)
-            Me.DataGridViewKitchenMovementProbability(1, RapjCount).Value = SplitKV(1)
-            Me.DataGridViewKitchenMovementProbability(2, RapjCount).Value = SplitKV(2)
-            Me.DataGridViewKitchenMovementProbability(3, RapjCount).Value = SplitKV(3)
-            Me.DataGridViewKitchenMovementProbability(4, RapjCount).Value = SplitKV(4)
-            Me.DataGridViewKitchenMovementProbability(5, RapjCount).Value = SplitKV(5)
+            Me.DataGridViewKitchenMovementProbability(0, KitchenRow).Value = SplitCsv(0)
+            Me.DataGridViewKitchenMovementProbability(1, KitchenRow).Value = SplitCsv(1)
+            Me.DataGridViewKitchenMovementProbability(2, KitchenRow).Value = SplitCsv(2)
+            Me.DataGridViewKitchenMovementProbability(3, KitchenRow).Value = SplitCsv(3)
+            Me.DataGridViewKitchenMovementProbability(4, KitchenRow).Value = SplitCsv(4)
+            Me.DataGridViewKitchenMovementProbability(5, KitchenRow).Value = SplitCsv(5)
 
-            CsvVWLen = SplitKV.Length
-            ReDim SplitKV(0 To CsvVWLen - 1)
+            SplitLen = SplitCsv.Length
+            ReDim SplitCsv(0 To SplitLen - 1)
         Next
 
-        writer.Close()
+        reader.Close()
 
         ' Recalculate so the derived values match the newly loaded cells.
         Call DataGridViewKitchenMovementProbability_Cal(Nothing, Nothing) '台所状態遷移表数値再計算
@@ -180,61 +177,61 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ButtonKitchenLoad2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKitchenLoad2.Click
-        Dim KVRead As String
-        Dim SplitKV() As String
-        Dim CsvVWLen As Integer
-        Dim RapjCount As Integer = 0
+        Dim CsvLine As String
+        Dim SplitCsv() As String
+        Dim SplitLen As Integer
+        Dim KitchenRow As Integer = 0
 
-        Dim writer As New System.IO.StreamReader("CsvFiles\KitchenData2.csv", System.Text.Encoding.GetEncoding("Shift-JIS"))
-        For RapjCount = 0 To 4
-            KVRead = writer.ReadLine
-            If KVRead = "" Then
+        Dim reader As New System.IO.StreamReader("CsvFiles\KitchenData2.csv", System.Text.Encoding.GetEncoding("Shift-JIS"))
+        For KitchenRow = 0 To 4
+            CsvLine = reader.ReadLine
+            If CsvLine = "" Then
                 Exit For
             End If
-            SplitKV = KVRead.Split(","c)
+            SplitCsv = CsvLine.Split(","c)
 
-            Me.DataGridViewKitchenMovementProbability(0, RapjCount).Value = SplitKV(0)
-            Me.DataGridViewKitchenMovementProbability(1, RapjCount).Value = SplitKV(1)
-            Me.DataGridViewKitchenMovementProbability(2, RapjCount).Value = SplitKV(2)
-            Me.DataGridViewKitchenMovementProbability(3, RapjCount).Value = SplitKV(3)
-            Me.DataGridViewKitchenMovementProbability(4, RapjCount).Value = SplitKV(4)
-            Me.DataGridViewKitchenMovementProbability(5, RapjCount).Value = SplitKV(5)
+            Me.DataGridViewKitchenMovementProbability(0, KitchenRow).Value = SplitCsv(0)
+            Me.DataGridViewKitchenMovementProbability(1, KitchenRow).Value = SplitCsv(1)
+            Me.DataGridViewKitchenMovementProbability(2, KitchenRow).Value = SplitCsv(2)
+            Me.DataGridViewKitchenMovementProbability(3, KitchenRow).Value = SplitCsv(3)
+            Me.DataGridViewKitchenMovementProbability(4, KitchenRow).Value = SplitCsv(4)
+            Me.DataGridViewKitchenMovementProbability(5, KitchenRow).Value = SplitCsv(5)
 
-            CsvVWLen = SplitKV.Length
-            ReDim SplitKV(0 To CsvVWLen - 1)
+            SplitLen = SplitCsv.Length
+            ReDim SplitCsv(0 To SplitLen - 1)
         Next
 
-        writer.Close()
+        reader.Close()
 
         Call DataGridViewKitchenMovementProbability_Cal(Nothing, Nothing) '台所状態遷移表数値再計算
     End Sub
 
     Private Sub ButtonKitchenLoad3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKitchenLoad3.Click
-        Dim KVRead As String
-        Dim SplitKV() As String
-        Dim CsvVWLen As Integer
-        Dim RapjCount As Integer = 0
+        Dim CsvLine As String
+        Dim SplitCsv() As String
+        Dim SplitLen As Integer
+        Dim KitchenRow As Integer = 0
 
-        Dim writer As New System.IO.StreamReader("CsvFiles\KitchenData3.csv", System.Text.Encoding.GetEncoding("Shift-JIS"))
-        For RapjCount = 0 To 4
-            KVRead = writer.ReadLine
-            If KVRead = "" Then
+        Dim reader As New System.IO.StreamReader("CsvFiles\KitchenData3.csv", System.Text.Encoding.GetEncoding("Shift-JIS"))
+        For KitchenRow = 0 To 4
+            CsvLine = reader.ReadLine
+            If CsvLine = "" Then
                 Exit For
             End If
-            SplitKV = KVRead.Split(","c)
+            SplitCsv = CsvLine.Split(","c)
 
-            Me.DataGridViewKitchenMovementProbability(0, RapjCount).Value = SplitKV(0)
-            Me.DataGridViewKitchenMovementProbability(1, RapjCount).Value = SplitKV(1)
-            Me.DataGridViewKitchenMovementProbability(2, RapjCount).Value = SplitKV(2)
-            Me.DataGridViewKitchenMovementProbability(3, RapjCount).Value = SplitKV(3)
-            Me.DataGridViewKitchenMovementProbability(4, RapjCount).Value = SplitKV(4)
-            Me.DataGridViewKitchenMovementProbability(5, RapjCount).Value = SplitKV(5)
+            Me.DataGridViewKitchenMovementProbability(0, KitchenRow).Value = SplitCsv(0)
+            Me.DataGridViewKitchenMovementProbability(1, KitchenRow).Value = SplitCsv(1)
+            Me.DataGridViewKitchenMovementProbability(2, KitchenRow).Value = SplitCsv(2)
+            Me.DataGridViewKitchenMovementProbability(3, KitchenRow).Value = SplitCsv(3)
+            Me.DataGridViewKitchenMovementProbability(4, KitchenRow).Value = SplitCsv(4)
+            Me.DataGridViewKitchenMovementProbability(5, KitchenRow).Value = SplitCsv(5)
 
-            CsvVWLen = SplitKV.Length
-            ReDim SplitKV(0 To CsvVWLen - 1)
+            SplitLen = SplitCsv.Length
+            ReDim SplitCsv(0 To SplitLen - 1)
         Next
 
-        writer.Close()
+        reader.Close()
 
         Call DataGridViewKitchenMovementProbability_Cal(Nothing, Nothing) '台所状態遷移表数値再計算
     End Sub
@@ -267,7 +264,7 @@ Partial Public Class Form1
         RemoveHandler DataGridViewComboBox.SelectedIndexChanged, _
             New EventHandler(AddressOf DataGridViewComboBox_SelectedIndexChanged)
     End Sub
-    Private Sub DataGridView_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridViewKitchenMovementProbability.CellClick
+    Private Sub DataGridViewKitchenMovementProbability_CellClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridViewKitchenMovementProbability.CellClick
         ' Runs on every cell click and sends F4 so a combo cell opens its drop-down list without a
         ' second click.
         SendKeys.Send("{F4}")
