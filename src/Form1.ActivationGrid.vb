@@ -143,7 +143,6 @@ Partial Public Class Form1
     Private Sub ButtonKitchenLoad1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKitchenLoad1.Click
         Dim CsvLine As String
         Dim SplitCsv() As String
-        Dim SplitLen As Integer
         Dim KitchenRow As Integer = 0
 
         Dim reader As New System.IO.StreamReader("CsvFiles\KitchenData1.csv", System.Text.Encoding.GetEncoding("Shift-JIS"))
@@ -164,9 +163,6 @@ Partial Public Class Form1
             Me.DataGridViewKitchenMovementProbability(3, KitchenRow).Value = SplitCsv(3)
             Me.DataGridViewKitchenMovementProbability(4, KitchenRow).Value = SplitCsv(4)
             Me.DataGridViewKitchenMovementProbability(5, KitchenRow).Value = SplitCsv(5)
-
-            SplitLen = SplitCsv.Length
-            ReDim SplitCsv(0 To SplitLen - 1)
         Next
 
         reader.Close()
@@ -179,7 +175,6 @@ Partial Public Class Form1
     Private Sub ButtonKitchenLoad2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKitchenLoad2.Click
         Dim CsvLine As String
         Dim SplitCsv() As String
-        Dim SplitLen As Integer
         Dim KitchenRow As Integer = 0
 
         Dim reader As New System.IO.StreamReader("CsvFiles\KitchenData2.csv", System.Text.Encoding.GetEncoding("Shift-JIS"))
@@ -196,9 +191,6 @@ Partial Public Class Form1
             Me.DataGridViewKitchenMovementProbability(3, KitchenRow).Value = SplitCsv(3)
             Me.DataGridViewKitchenMovementProbability(4, KitchenRow).Value = SplitCsv(4)
             Me.DataGridViewKitchenMovementProbability(5, KitchenRow).Value = SplitCsv(5)
-
-            SplitLen = SplitCsv.Length
-            ReDim SplitCsv(0 To SplitLen - 1)
         Next
 
         reader.Close()
@@ -209,7 +201,6 @@ Partial Public Class Form1
     Private Sub ButtonKitchenLoad3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonKitchenLoad3.Click
         Dim CsvLine As String
         Dim SplitCsv() As String
-        Dim SplitLen As Integer
         Dim KitchenRow As Integer = 0
 
         Dim reader As New System.IO.StreamReader("CsvFiles\KitchenData3.csv", System.Text.Encoding.GetEncoding("Shift-JIS"))
@@ -226,9 +217,6 @@ Partial Public Class Form1
             Me.DataGridViewKitchenMovementProbability(3, KitchenRow).Value = SplitCsv(3)
             Me.DataGridViewKitchenMovementProbability(4, KitchenRow).Value = SplitCsv(4)
             Me.DataGridViewKitchenMovementProbability(5, KitchenRow).Value = SplitCsv(5)
-
-            SplitLen = SplitCsv.Length
-            ReDim SplitCsv(0 To SplitLen - 1)
         Next
 
         reader.Close()

@@ -45,10 +45,6 @@ Partial Public Class Form1
             ' range. The list entry is the first two fields joined with no separator. For example,
             ' "A,B,C" is shown as "AB".
             Me.ListBoxOtomoLoad.Items.Add(OtomoSplit(0) & OtomoSplit(1))
-
-            Dim SplitLen As Integer = OtomoSplit.Length
-
-            ReDim OtomoSplit(SplitLen - 1)
         Loop While Not StreamReader.EndOfStream
         ' Closing the reader releases the CSV file once all rows are read.
         StreamReader.Close()

@@ -566,9 +566,6 @@ Partial Public Class Form1
             ' Uses the same text the save handler shows: name plus label.
             ListBoxOtomoLoad.Items.Add(OtomoDataArrays(0) & OtomoDataArrays(1))
 
-            i = OtomoDataArrays.Length
-            ReDim OtomoDataArrays(i - 1)
-
         Loop While Not StreamReaderDelete.EndOfStream
 
         StreamReaderDelete.Close()
