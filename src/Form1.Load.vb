@@ -719,8 +719,8 @@ Partial Public Class Form1
         ColumnCombo3.Items.Add("招きネコの幸運")
 
         '列５=スキルB・列６＝スキルC
-        Dim ColumnCombo4 As New DataGridViewComboBoxColumn()
-        Dim ColumnCombo5 As New DataGridViewComboBoxColumn()
+        Dim ColumnCombo4 As DataGridViewComboBoxColumn
+        Dim ColumnCombo5 As DataGridViewComboBoxColumn
         ' The clones take ColumnCombo3's item list as it stands at this point, so skills B and C
         ' offer the same choices as skill A. They are made before ColumnCombo3 gets its header,
         ' display style and drop-down width, so those settings are repeated below for each clone.
