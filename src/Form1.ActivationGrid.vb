@@ -83,7 +83,7 @@ Partial Public Class Form1
             Dim writer As New System.IO.StreamWriter("CsvFiles\KitchenData1.csv", False, System.Text.Encoding.GetEncoding("Shift-JIS"))
 
             For KitchenRow = 0 To 4
-                ' Each line holds five rows of six cells joined by commas without quoting, so cell
+                ' Each line holds one row's six cells joined by commas without quoting, so cell
                 ' values must not contain commas.
                 CsvLine = Me.DataGridViewKitchenMovementProbability(0, KitchenRow).Value
                 For KitchenColumn = 1 To 5
